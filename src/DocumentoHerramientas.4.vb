@@ -452,7 +452,8 @@ Partial Public Class DocumentoHerramientas
     ''' </summary>
     Private Sub EnlazarControles() Implements MFB.EnlazarControles
         ' The units catalog is read from catalogos\tipo_unidades.xml under the program folder.
-        ' ReadXml throws when that file is missing.
+        ' ReadXml throws when that file is missing. The table is emptied first, since ReadXml appends.
+        DS_Auxiliar1.TIPO_UNIDADES.Clear()
         DS_Auxiliar1.ReadXml(Application.StartupPath + "\catalogos\tipo_unidades.xml")
         unidadesSource.ResetBindings(False)
         ' The data member must match the table name in that XML, and it is set after loading so

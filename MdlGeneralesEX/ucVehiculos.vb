@@ -1,0 +1,61 @@
+Imports MdlGeneralesEX.WSEDIV2ControlEJB
+
+''' <summary>The grid of the vehicles that bring a document's goods: plate, make, model, series and tonnes.</summary>
+Public Class ucVehiculos
+    Inherits UserControl
+
+    Private ReadOnly tabla As New DataTable("Vehiculos")
+    Public dgvVehiculos As New DataGridView With {.Dock = DockStyle.Fill, .DataSource = tabla}
+
+    Public Sub New()
+        For Each col In {"Placa", "Marca", "Modelo", "Serie"}
+            tabla.Columns.Add(col)
+        Next
+        tabla.Columns.Add("Toneladas", GetType(Decimal))
+        Controls.Add(dgvVehiculos)
+    End Sub
+
+    Private Function Fila(ByVal i As Integer) As DataRow
+        Return tabla.Select()(i)
+    End Function
+
+    Public Function Cuantos() As Integer
+        Return tabla.Select().Length
+    End Function
+
+    Public Function Placa(ByVal i As Integer) As String
+        Return Fila(i)("Placa").ToString()
+    End Function
+
+    Public Function Marca(ByVal i As Integer) As String
+        Return Fila(i)("Marca").ToString()
+    End Function
+
+    Public Function Modelo(ByVal i As Integer) As String
+        Return Fila(i)("Modelo").ToString()
+    End Function
+
+    Public Function Serie(ByVal i As Integer) As String
+        Return Fila(i)("Serie").ToString()
+    End Function
+
+    Public Function toneladas(ByVal i As Integer) As Decimal
+        Return If(IsDBNull(Fila(i)("Toneladas")), 0D, CDec(Fila(i)("Toneladas")))
+    End Function
+
+    ''' <summary>Replaces the rows with the document's vehicles.</summary>
+    Public Sub AgregarVehiculos(ByVal vehiculos As ClsAduanaMultipleVehiculos())
+        tabla.Clear()
+        For Each v In If(vehiculos, New ClsAduanaMultipleVehiculos() {})
+            tabla.Rows.Add(v.placa_de_Vehiculo, v.marca_de_Vehiculo, v.modelo_de_Vehiculo, "",
+                           If(String.IsNullOrEmpty(v.vehiculos_de_cargaPesada), 0D, CDec(v.vehiculos_de_cargaPesada)))
+        Next
+    End Sub
+
+    ''' <summary>Only viewing: the grid becomes read-only.</summary>
+    Public Sub paraVisualizar()
+        dgvVehiculos.ReadOnly = True
+        dgvVehiculos.AllowUserToAddRows = False
+        dgvVehiculos.AllowUserToDeleteRows = False
+    End Sub
+End Class
