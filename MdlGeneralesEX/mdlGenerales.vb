@@ -106,11 +106,14 @@ Public Module mdlGenerales
         Next
     End Sub
 
-    ''' <summary>Clears the error marks of every control of the form.</summary>
+    ''' <summary>Clears the error marks of every control of the form (not the provider's own icon windows).</summary>
     Public Sub limpiarMensajeroDeError(ByVal frm As Control, ByVal pMensajero As ErrorProvider)
-        For Each c As Control In frm.Controls
-            pMensajero.SetError(c, "")
-            limpiarMensajeroDeError(c, pMensajero)
+        For Each c In frm.Controls.Cast(Of Control)().Where(Function(x) x.GetType().DeclaringType IsNot GetType(ErrorProvider)).ToList()
+            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl Then
+                limpiarMensajeroDeError(c, pMensajero)
+            Else
+                pMensajero.SetError(c, "")
+            End If
         Next
     End Sub
 
