@@ -42,6 +42,7 @@ Public MustInherit Class PruebaBase
     ''' <summary>Signs the seed user in and opens the main window, as the example's start does.</summary>
     Protected Sub Entrar(ByVal nidusuario As String)
         CerrarTodo()
+        Programa.AccionInicial = enumAccionesDeDocumento.sinAccion
         Assert.True(Programa.IniciarSesion(nidusuario))
         Principal = New frmPrincipal
         FPrincipal = Principal
@@ -53,8 +54,9 @@ Public MustInherit Class PruebaBase
         Return Abierto(Sub() Principal.btnNuevo.PerformClick())
     End Function
 
-    ''' <summary>Double-click on a request of the main window's list.</summary>
-    Protected Function Abrir(ByVal codigo As String) As DocumentoHerramientas
+    ''' <summary>Double-click on a request of the main window's list, with the start's initial action.</summary>
+    Protected Function Abrir(ByVal codigo As String, Optional ByVal accion As enumAccionesDeDocumento = enumAccionesDeDocumento.sinAccion) As DocumentoHerramientas
+        Programa.AccionInicial = accion
         Principal.EjecutarConsulta()
         Principal.lstDocumentos.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = codigo).Selected = True
         Return Abierto(Sub() Principal.AbrirSeleccionado())
