@@ -72,9 +72,9 @@ Partial Public Class DocumentoHerramientas
         txtobservacionessupervisor.ReadOnly = False
         txtDescripcion.ReadOnly = False
         'Comprobando si estamos en creando el documento
-        If (gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.EnCurso Or gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.Etapa1) And tieneElRolUsuario(pTipoRolDocumento).Equals(Mod_valmelix.PAR_ControlMensajes.RespuestaCorrecta) Then
+        If (gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.EnCurso Or gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.Etapa1 Or gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.Rechazado) And tieneElRolUsuario(pTipoRolDocumento).Equals(Mod_valmelix.PAR_ControlMensajes.RespuestaCorrecta) Then
 
-            ' Only a user from the document's own company gets full editing in EnCurso or Etapa1.
+            ' Only a user from the document's own company gets full editing in EnCurso, Etapa1 or Rechazado.
             ' Anyone else gets a read-only view, except the two role checks below, which reopen
             ' one text box each.
             If gobjEJBDocumento.nidempresa = PAR_ValidaUsuario.nidempresa Then

@@ -81,14 +81,14 @@ Namespace MdlGeneralesEX.WSEDIV2ControlEJB
             Return If(doc Is Nothing, Nothing, Completar(doc, docs))
         End Function
 
-        ''' <summary>"I" stores the payload of a registered document, "U" replaces it (a rejected one goes back to Etapa1).</summary>
+        ''' <summary>"I" stores the payload of a registered document, "U" replaces it (the owner's update of a rejected one puts it back in Etapa1).</summary>
         Public Function AduanaMultipleDocumento(ByVal datos As ClsAduanaMultiple, ByVal accion As String, ByVal usuario As ClsValidaUsuario, ByVal cifrado As ClsCifrado) As String
             If datos Is Nothing OrElse Not CifradoValido(cifrado, LlaveCifradoDocumento, datos.niddocumento) Then Return "False"
             Dim docs = Cargar()
             Dim doc = Buscar(docs, datos.niddocumento)
             If doc Is Nothing OrElse (accion <> "I" AndAlso accion <> "U") Then Return "False"
             doc.documentoAduanaMultiple = {datos}
-            If accion = "U" AndAlso doc.estado_documento = Rechazado Then doc.estado_documento = Etapa1
+            If accion = "U" AndAlso doc.estado_documento = Rechazado AndAlso usuario?.nidempresa = doc.nidempresa Then doc.estado_documento = Etapa1
             Incidencia(doc, usuario, If(accion = "I", "Datos del documento registrados", "Documento actualizado"))
             Guardar(docs)
             Return "True"
