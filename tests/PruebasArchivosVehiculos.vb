@@ -1,0 +1,57 @@
+Imports System.IO
+
+''' <summary>Job 10: attached files and vehicles are saved with the request and come back with it.</summary>
+Public Class PruebasArchivosVehiculos
+    Inherits PruebaBase
+
+    Private Shared Function Listados(ByVal f As DocumentoHerramientas) As String()
+        Return f.UcArchivos1.lstArchivos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub LosArchivosSeGuardanUnaVez()
+        Entrar("1")
+        Dim primero = Path.GetTempFileName(), segundo = Path.GetTempFileName()
+        File.WriteAllText(primero, "permiso de trabajo")
+        Dim f = Nuevo()
+        Llenar(f)
+        f.UcArchivos1.AgregarArchivo(primero)
+        Grabar(f)
+        Dim codigo = f.txtCodigo.Text
+        f = Abrir(codigo)
+        Assert.Equal({Path.GetFileName(primero)}, Listados(f))
+        f.UcArchivos1.AgregarArchivo(segundo)
+        Grabar(f)
+        Grabar(f)
+        Dim d = Almacenado(codigo)
+        Assert.Equal({Path.GetFileName(primero), Path.GetFileName(segundo)}, d.relacion_Archivos.Select(Function(a) a.nombre))
+        Assert.Equal(2, d.incidencias.Count(Function(i) i.evento.StartsWith("Archivo anexado")))
+        Assert.Equal("permiso de trabajo", File.ReadAllText(Path.Combine(WS_WSEDIV2ControlEJB.CarpetaDatos, "archivos", d.nid, Path.GetFileName(primero))))
+
+        Entrar("4")
+        f = Abrir(codigo)
+        Assert.Equal({Path.GetFileName(primero), Path.GetFileName(segundo)}, Listados(f))
+        Assert.False(f.UcArchivos1.btnAgregar.Enabled)
+        File.Delete(primero)
+        File.Delete(segundo)
+    End Sub
+
+    <Fact>
+    Public Sub LosVehiculosSeGuardanYRegresan()
+        Entrar("1")
+        Dim codigo = Creada()
+        Dim f = Abrir(codigo)
+        Assert.Equal(0, f.UcVehiculos1.Cuantos())
+        Dim vehiculos = CType(f.UcVehiculos1.dgvVehiculos.DataSource, DataTable)
+        vehiculos.Rows.Add("ABC123", "KENWORTH", "T800", "", 20.5D)
+        vehiculos.Rows.Add("XYZ987", "VOLVO", "FH", "", 15D)
+        Grabar(f)
+        f = Abrir(codigo)
+        Assert.Equal({"ABC123 KENWORTH T800 20.5", "XYZ987 VOLVO FH 15"},
+                     Enumerable.Range(0, f.UcVehiculos1.Cuantos()).Select(Function(i) f.UcVehiculos1.Placa(i) & " " & f.UcVehiculos1.Marca(i) & " " &
+                                                                                  f.UcVehiculos1.Modelo(i) & " " & f.UcVehiculos1.toneladas(i)))
+        Assert.False(f.UcVehiculos1.dgvVehiculos.ReadOnly)
+        Entrar("5")
+        Assert.True(Abrir(codigo).UcVehiculos1.dgvVehiculos.ReadOnly)
+    End Sub
+End Class
