@@ -419,6 +419,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
             Dim view = If(rowIndex >= 0 AndAlso rowIndex = NewRowIndex, BoundView(), Nothing)
             If view IsNot Nothing AndAlso userMove Then
+                userMove = False ' one row a gesture: adding it moves the position, which comes back here
                 view.Table.Rows.Add(view.Table.NewRow()) ' it takes the placeholder's index
             ElseIf view IsNot Nothing Then
                 MyBase.SetCurrentCellAddressCore(-1, -1, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -443,7 +444,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
-            userMove = True
+            userMove = e.KeyCode <> Keys.Delete ' deleting the last row moves onto the placeholder: no new row
             Try
                 Return MyBase.ProcessDataGridViewKey(e)
             Finally
