@@ -15,28 +15,57 @@ Public Class BarraSuperior
     Public Event ApiDer_Click()
     Public Event ApiCerrar_Click()
 
-    Public tlbarBtnNuevo As ToolStripButton = Boton("Nuevo", Sub() RaiseEvent ApiNuevo_Click())
-    Public tlbarBtnGrabar As ToolStripButton = Boton("Grabar", Sub() RaiseEvent ApiGrabar_Click())
-    Public tlbarBtnAprobar As ToolStripButton = Boton("Aprobar", Sub() RaiseEvent ApiAprobar_Click())
-    Public tlbarBtnRechazar As ToolStripButton = Boton("Rechazar", Sub() RaiseEvent ApiRechazar_Click())
-    Public tlbarBtnCopiar As ToolStripButton = Boton("Copiar documento", Sub() RaiseEvent ApiCopiarDocumento_Click())
-    Public tlbarBtnImpresion As ToolStripButton = Boton("Impresión", Sub() RaiseEvent ApiImpresion_Click())
-    Public tlbarBtnIncidencias As ToolStripButton = Boton("Incidencias", Sub() RaiseEvent ApiIncidencias_Click())
-    Public tlbarBtnAutoasignar As ToolStripButton = Boton("Autoasignar", Sub() RaiseEvent ApiAutoasignar_Click())
-    Public tlbarBtnDeshacer As ToolStripButton = Boton("Deshacer", Sub() RaiseEvent ApiDesHacer_Click())
-    Public tlbarBtnIzq As ToolStripButton = Boton("<", Sub() RaiseEvent ApiIzq_Click())
-    Public tlbarBtnDer As ToolStripButton = Boton(">", Sub() RaiseEvent ApiDer_Click())
-    Public tlbarBtnCerrar As ToolStripButton = Boton("Cerrar", Sub() RaiseEvent ApiCerrar_Click())
+    Public tlbarBtnNuevo As ToolStripButton = Boton("Nuevo")
+    Public tlbarBtnGrabar As ToolStripButton = Boton("Grabar")
+    Public tlbarBtnAprobar As ToolStripButton = Boton("Aprobar")
+    Public tlbarBtnRechazar As ToolStripButton = Boton("Rechazar")
+    Public tlbarBtnCopiar As ToolStripButton = Boton("Copiar documento")
+    Public tlbarBtnImpresion As ToolStripButton = Boton("Impresión")
+    Public tlbarBtnIncidencias As ToolStripButton = Boton("Incidencias")
+    Public tlbarBtnAutoasignar As ToolStripButton = Boton("Autoasignar")
+    Public tlbarBtnDeshacer As ToolStripButton = Boton("Deshacer")
+    Public tlbarBtnIzq As ToolStripButton = Boton("<")
+    Public tlbarBtnDer As ToolStripButton = Boton(">")
+    Public tlbarBtnCerrar As ToolStripButton = Boton("Cerrar")
 
     Public Sub New()
         MyBase.New(New ToolStripItem() {})
         Dock = DockStyle.Top
     End Sub
 
-    Private Function Boton(ByVal texto As String, ByVal accion As Action) As ToolStripButton
-        Dim b As New ToolStripButton(texto)
-        AddHandler b.Click, Sub(s, e) accion()
-        Items.Add(b)
-        Return b
+    Private Function Boton(ByVal texto As String) As ToolStripButton
+        Dim lobjBoton As New ToolStripButton(texto)
+        AddHandler lobjBoton.Click, AddressOf Boton_Click
+        Items.Add(lobjBoton)
+        Return lobjBoton
     End Function
+
+    ''' <summary>Raises the event of the button clicked.</summary>
+    Private Sub Boton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If sender Is tlbarBtnNuevo Then
+            RaiseEvent ApiNuevo_Click()
+        ElseIf sender Is tlbarBtnGrabar Then
+            RaiseEvent ApiGrabar_Click()
+        ElseIf sender Is tlbarBtnAprobar Then
+            RaiseEvent ApiAprobar_Click()
+        ElseIf sender Is tlbarBtnRechazar Then
+            RaiseEvent ApiRechazar_Click()
+        ElseIf sender Is tlbarBtnCopiar Then
+            RaiseEvent ApiCopiarDocumento_Click()
+        ElseIf sender Is tlbarBtnImpresion Then
+            RaiseEvent ApiImpresion_Click()
+        ElseIf sender Is tlbarBtnIncidencias Then
+            RaiseEvent ApiIncidencias_Click()
+        ElseIf sender Is tlbarBtnAutoasignar Then
+            RaiseEvent ApiAutoasignar_Click()
+        ElseIf sender Is tlbarBtnDeshacer Then
+            RaiseEvent ApiDesHacer_Click()
+        ElseIf sender Is tlbarBtnIzq Then
+            RaiseEvent ApiIzq_Click()
+        ElseIf sender Is tlbarBtnDer Then
+            RaiseEvent ApiDer_Click()
+        ElseIf sender Is tlbarBtnCerrar Then
+            RaiseEvent ApiCerrar_Click()
+        End If
+    End Sub
 End Class

@@ -27,64 +27,66 @@ Public Class DefaultForm
 
     ''' <summary>Enables each toolbar button by the document's state, the user's role and company.</summary>
     Public Sub habilitaBotonesPorEstado(ByVal estado As enumEstadoDeDocumento, ByVal rol As enumRolesUsuario, ByVal tipo As enumTipoDocumento, ByVal documento As ClsDocumento)
-        Dim tieneNid = documento IsNot Nothing AndAlso Not String.IsNullOrEmpty(documento.nid)
-        Dim conRol = tieneElRolUsuario(rol)
-        Dim porAprobar = estado = enumEstadoDeDocumento.Etapa1 OrElse estado = enumEstadoDeDocumento.Rechazado
+        Dim lblnTieneNid As Boolean = Not documento Is Nothing AndAlso Not String.IsNullOrEmpty(documento.nid)
+        Dim lblnConRol As Boolean = tieneElRolUsuario(rol)
+        Dim lblnPorAprobar As Boolean = estado = enumEstadoDeDocumento.Etapa1 OrElse estado = enumEstadoDeDocumento.Rechazado
         With BarraSuperior1
             .tlbarBtnNuevo.Enabled = True
             .tlbarBtnCerrar.Enabled = True
-            .tlbarBtnGrabar.Enabled = conRol AndAlso (porAprobar OrElse estado = enumEstadoDeDocumento.EnCurso)
-            .tlbarBtnAprobar.Enabled = conRol AndAlso porAprobar
+            .tlbarBtnGrabar.Enabled = lblnConRol AndAlso (lblnPorAprobar OrElse estado = enumEstadoDeDocumento.EnCurso)
+            .tlbarBtnAprobar.Enabled = lblnConRol AndAlso lblnPorAprobar
             .tlbarBtnRechazar.Enabled = (estado = enumEstadoDeDocumento.Etapa1 OrElse estado = enumEstadoDeDocumento.Aprobado) AndAlso
-                documento IsNot Nothing AndAlso documento.nidempresa <> PAR_ValidaUsuario.nidempresa
-            .tlbarBtnCopiar.Enabled = tieneNid AndAlso validaPermisoDeCreacion(tipo)
-            For Each b In { .tlbarBtnImpresion, .tlbarBtnIncidencias, .tlbarBtnAutoasignar, .tlbarBtnDeshacer, .tlbarBtnIzq, .tlbarBtnDer}
-                b.Enabled = tieneNid
+                Not documento Is Nothing AndAlso documento.nidempresa <> PAR_ValidaUsuario.nidempresa
+            .tlbarBtnCopiar.Enabled = lblnTieneNid AndAlso validaPermisoDeCreacion(tipo)
+            For Each lobjBoton As ToolStripButton In New ToolStripButton() { .tlbarBtnImpresion, .tlbarBtnIncidencias, .tlbarBtnAutoasignar, .tlbarBtnDeshacer, .tlbarBtnIzq, .tlbarBtnDer}
+                lobjBoton.Enabled = lblnTieneNid
             Next
         End With
     End Sub
 
     ''' <summary>Registers the header the form filled; the new nid, code and state go into gobjEJBDocumento (nid "" on failure).</summary>
     Public Sub obtenerCodigoDeDocumento(ByVal pNidEmpresaDestino As String)
-        Dim registrado = WS_WSEDIV2ControlEJB.RegistraDocumento(gobjEJBDocumento, pNidEmpresaDestino, Sesion())
-        If registrado Is Nothing Then
+        Dim lobjRegistrado As ClsDocumento = WS_WSEDIV2ControlEJB.RegistraDocumento(gobjEJBDocumento, pNidEmpresaDestino, Sesion())
+        If lobjRegistrado Is Nothing Then
             gobjEJBDocumento.nid = ""
             Return
         End If
-        gobjEJBDocumento.nid = registrado.nid
-        gobjEJBDocumento.codigo_de_documento = registrado.codigo_de_documento
-        gobjEJBDocumento.fechacreacion = registrado.fechacreacion
-        gobjEJBDocumento.estado_documento = registrado.estado_documento
-        gobjEJBDocumento.nidestado_documento = registrado.nidestado_documento
-        gobjEJBDocumento.descripcion_estado_documento = registrado.descripcion_estado_documento
+        gobjEJBDocumento.nid = lobjRegistrado.nid
+        gobjEJBDocumento.codigo_de_documento = lobjRegistrado.codigo_de_documento
+        gobjEJBDocumento.fechacreacion = lobjRegistrado.fechacreacion
+        gobjEJBDocumento.estado_documento = lobjRegistrado.estado_documento
+        gobjEJBDocumento.nidestado_documento = lobjRegistrado.nidestado_documento
+        gobjEJBDocumento.descripcion_estado_documento = lobjRegistrado.descripcion_estado_documento
     End Sub
 
     ''' <summary>The document is held by that user; empty strings mean the session user.</summary>
     Public Sub Autoasignar(ByVal pNidEmpresa As String, ByVal pNidUsuario As String)
-        If String.IsNullOrEmpty(gobjEJBDocumento?.nid) Then Return
-        WS_WSEDIV2ControlEJB.AsignaDocumento(gobjEJBDocumento.nid, New ClsValidaUsuario With {
-            .nidempresa = If(pNidEmpresa = "", PAR_ValidaUsuario.nidempresa, pNidEmpresa),
-            .nidusuario = If(pNidUsuario = "", PAR_ValidaUsuario.nidusuario, pNidUsuario)})
+        If gobjEJBDocumento Is Nothing OrElse String.IsNullOrEmpty(gobjEJBDocumento.nid) Then Return
+        Dim lobjUsuario As New ClsValidaUsuario
+        lobjUsuario.nidempresa = If(pNidEmpresa = "", PAR_ValidaUsuario.nidempresa, pNidEmpresa)
+        lobjUsuario.nidusuario = If(pNidUsuario = "", PAR_ValidaUsuario.nidusuario, pNidUsuario)
+        WS_WSEDIV2ControlEJB.AsignaDocumento(gobjEJBDocumento.nid, lobjUsuario)
     End Sub
 
     ''' <summary>True when the session user or nobody holds the document; with pAsignar, takes it when free.</summary>
     Public Function validaAutoAsignacion(ByVal pAsignar As Boolean) As Boolean
-        Dim titular = WS_WSEDIV2ControlEJB.DocumentoAsignado(gobjEJBDocumento.nid)
-        If titular Is Nothing Then
+        Dim lobjTitular As ClsValidaUsuario = WS_WSEDIV2ControlEJB.DocumentoAsignado(gobjEJBDocumento.nid)
+        If lobjTitular Is Nothing Then
             If pAsignar Then Autoasignar("", "")
             Return True
         End If
-        Return titular.nidusuario = PAR_ValidaUsuario.nidusuario
+        Return lobjTitular.nidusuario = PAR_ValidaUsuario.nidusuario
     End Function
 
     ''' <summary>Stores with the service a SHA-256 digest of the document's data and the signer.</summary>
     Public Function firmarDocumentoDigitalmente() As Boolean
         Try
-            Dim datos As New StringWriter
-            Call New XmlSerializer(GetType(ClsAduanaMultiple)).Serialize(datos, gobjEJBDocumento.documentoAduanaMultiple(0))
-            Using sha = SHA256.Create()
-                Dim firma = BitConverter.ToString(sha.ComputeHash(Encoding.UTF8.GetBytes(datos.ToString() & "|" & PAR_ValidaUsuario.nidusuario))).Replace("-", "")
-                Return WS_WSEDIV2ControlEJB.FirmaDocumento(gobjEJBDocumento.nid, Sesion(), firma)
+            Dim lobjDatos As New StringWriter
+            Dim lobjSerializador As New XmlSerializer(GetType(ClsAduanaMultiple))
+            lobjSerializador.Serialize(lobjDatos, gobjEJBDocumento.documentoAduanaMultiple(0))
+            Using lobjSha As SHA256 = SHA256.Create()
+                Dim strFirma As String = BitConverter.ToString(lobjSha.ComputeHash(Encoding.UTF8.GetBytes(lobjDatos.ToString() & "|" & PAR_ValidaUsuario.nidusuario))).Replace("-", "")
+                Return WS_WSEDIV2ControlEJB.FirmaDocumento(gobjEJBDocumento.nid, Sesion(), strFirma)
             End Using
         Catch ex As Exception
             Return False
@@ -93,15 +95,19 @@ Public Class DefaultForm
 
     ''' <summary>The stored signature with its signer and date, for the report ("" when unsigned).</summary>
     Public Function firmaReportes() As String
-        Dim doc = WS_WSEDIV2ControlEJB.DocumentoConsulta(CInt(gobjEJBDocumento.nid), Sesion(),
-            New ClsCifrado With {.PCifrado = Encriptado(PAR_ControlMensajes.CifradoDocumentoPlaneacion, gobjEJBDocumento.nid)})
-        If doc Is Nothing OrElse String.IsNullOrEmpty(doc.firma) Then Return ""
-        Return doc.firma & " " & doc.firmante & " " & doc.fechafirma
+        Dim lobjCifrado As New ClsCifrado
+        lobjCifrado.PCifrado = Encriptado(PAR_ControlMensajes.CifradoDocumentoPlaneacion, gobjEJBDocumento.nid)
+        Dim lobjDocumento As ClsDocumento = WS_WSEDIV2ControlEJB.DocumentoConsulta(CInt(gobjEJBDocumento.nid), Sesion(), lobjCifrado)
+        If lobjDocumento Is Nothing OrElse String.IsNullOrEmpty(lobjDocumento.firma) Then Return ""
+        Return lobjDocumento.firma & " " & lobjDocumento.firmante & " " & lobjDocumento.fechafirma
     End Function
 
     ''' <summary>The service moves the document on to its next state; True when it did.</summary>
     Public Function ControlDeFlujos(ByVal pNidEmpresa As String, ByVal pNidUsuario As String) As Boolean
-        Return WS_WSEDIV2ControlEJB.ControlDeFlujo(gobjEJBDocumento.nid, New ClsValidaUsuario With {.nidempresa = pNidEmpresa, .nidusuario = pNidUsuario})
+        Dim lobjUsuario As New ClsValidaUsuario
+        lobjUsuario.nidempresa = pNidEmpresa
+        lobjUsuario.nidusuario = pNidUsuario
+        Return WS_WSEDIV2ControlEJB.ControlDeFlujo(gobjEJBDocumento.nid, lobjUsuario)
     End Function
 
     ''' <summary>The service rejects the document; on success the form's state becomes Recuperado.</summary>
@@ -122,7 +128,7 @@ Public Class DefaultForm
     End Function
 
     Public Function tieneElRolUsuario(ByVal rol As enumRolesUsuario) As Boolean
-        Return PAR_ValidaUsuario.roles IsNot Nothing AndAlso PAR_ValidaUsuario.roles.Contains(CStr(CInt(rol)))
+        Return Not PAR_ValidaUsuario.roles Is Nothing AndAlso Array.IndexOf(PAR_ValidaUsuario.roles, CStr(CInt(rol))) >= 0
     End Function
 
     Public Sub Salir()
@@ -131,16 +137,22 @@ Public Class DefaultForm
 
     ''' <summary>Puts in the data set's CODEBAR table one row: a Code 39 barcode (PNG) of the document's nid.</summary>
     Public Sub generarCodigoBarras(ByVal ds As DataSet)
-        Dim escritor As New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.CODE_39,
-            .Options = New ZXing.Common.EncodingOptions With {.Width = 300, .Height = 60}}
-        Using imagen = escritor.Write(gobjEJBDocumento.nid), png As New MemoryStream
-            imagen.Save(png, Imaging.ImageFormat.Png)
+        Dim lobjEscritor As New ZXing.BarcodeWriter
+        lobjEscritor.Format = ZXing.BarcodeFormat.CODE_39
+        lobjEscritor.Options = New ZXing.Common.EncodingOptions
+        lobjEscritor.Options.Width = 300
+        lobjEscritor.Options.Height = 60
+        Using lobjImagen As Bitmap = lobjEscritor.Write(gobjEJBDocumento.nid), lobjPng As New MemoryStream
+            lobjImagen.Save(lobjPng, Imaging.ImageFormat.Png)
             ds.Tables("CODEBAR").Clear()
-            ds.Tables("CODEBAR").Rows.Add(png.ToArray())
+            ds.Tables("CODEBAR").Rows.Add(lobjPng.ToArray())
         End Using
     End Sub
 
     Private Shared Function Sesion() As ClsValidaUsuario
-        Return New ClsValidaUsuario With {.nidempresa = PAR_ValidaUsuario.nidempresa, .nidusuario = PAR_ValidaUsuario.nidusuario}
+        Dim lobjUsuario As New ClsValidaUsuario
+        lobjUsuario.nidempresa = PAR_ValidaUsuario.nidempresa
+        lobjUsuario.nidusuario = PAR_ValidaUsuario.nidusuario
+        Return lobjUsuario
     End Function
 End Class

@@ -10,8 +10,9 @@ Public Class clControlMensajes
 
     ''' <summary>A new instance filled from the service.</summary>
     Public Function ActualizaControlMensajes() As clControlMensajes
-        Return New clControlMensajes With {
-            .CifradoDocumento = WS_WSEDIV2ControlEJB.LlaveCifradoDocumento,
-            .CifradoDocumentoPlaneacion = WS_WSEDIV2ControlEJB.LlaveCifradoDocumentoPlaneacion}
+        Dim lobjControlMensajes As New clControlMensajes
+        lobjControlMensajes.CifradoDocumento = WS_WSEDIV2ControlEJB.LlaveCifradoDocumento
+        lobjControlMensajes.CifradoDocumentoPlaneacion = WS_WSEDIV2ControlEJB.LlaveCifradoDocumentoPlaneacion
+        Return lobjControlMensajes
     End Function
 End Class

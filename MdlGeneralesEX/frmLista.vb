@@ -2,25 +2,41 @@
 Public Class frmLista
     Inherits Form
 
-    Public lstElementos As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False}
-    Public btnAceptar As New Button With {.Text = "Aceptar", .DialogResult = DialogResult.OK, .Dock = DockStyle.Right}
-    Public btnCancelar As New Button With {.Text = "Cancelar", .DialogResult = DialogResult.Cancel, .Dock = DockStyle.Right}
+    Public lstElementos As New ListView
+    Public btnAceptar As New Button
+    Public btnCancelar As New Button
 
     Public Sub New(ByVal titulo As String, ByVal columnas As String(), ByVal filas As IEnumerable(Of String()))
         Text = titulo
         Size = New Size(640, 360)
         StartPosition = FormStartPosition.CenterParent
-        For Each col In columnas
-            lstElementos.Columns.Add(col, 200)
+        lstElementos.Dock = DockStyle.Fill
+        lstElementos.View = View.Details
+        lstElementos.FullRowSelect = True
+        lstElementos.MultiSelect = False
+        btnAceptar.Text = "Aceptar"
+        btnAceptar.DialogResult = DialogResult.OK
+        btnAceptar.Dock = DockStyle.Right
+        btnCancelar.Text = "Cancelar"
+        btnCancelar.DialogResult = DialogResult.Cancel
+        btnCancelar.Dock = DockStyle.Right
+        For Each strColumna As String In columnas
+            lstElementos.Columns.Add(strColumna, 200)
         Next
-        For Each fila In filas
-            lstElementos.Items.Add(New ListViewItem(fila))
+        For Each strFila As String() In filas
+            lstElementos.Items.Add(New ListViewItem(strFila))
         Next
-        Dim botones As New Panel With {.Dock = DockStyle.Bottom, .Height = 30}
-        botones.Controls.AddRange({btnAceptar, btnCancelar})
-        Controls.AddRange({lstElementos, botones})
+        Dim lobjBotones As New Panel
+        lobjBotones.Dock = DockStyle.Bottom
+        lobjBotones.Height = 30
+        lobjBotones.Controls.AddRange(New Control() {btnAceptar, btnCancelar})
+        Controls.AddRange(New Control() {lstElementos, lobjBotones})
         AcceptButton = btnAceptar
         CancelButton = btnCancelar
-        AddHandler lstElementos.DoubleClick, Sub() btnAceptar.PerformClick()
+        AddHandler lstElementos.DoubleClick, AddressOf lstElementos_DoubleClick
+    End Sub
+
+    Private Sub lstElementos_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+        btnAceptar.PerformClick()
     End Sub
 End Class

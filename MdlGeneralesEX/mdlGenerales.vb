@@ -59,60 +59,68 @@ Public Module mdlGenerales
 
     ''' <summary>TripleDES (key = MD5 of pLlave) of pTexto, in Base64.</summary>
     Public Function Encriptado(ByVal pLlave As String, ByVal pTexto As String) As String
-        Using md5 As New MD5CryptoServiceProvider, des As New TripleDESCryptoServiceProvider With {.Mode = CipherMode.ECB}
-            des.Key = md5.ComputeHash(Encoding.UTF8.GetBytes(pLlave))
-            Dim bytes = Encoding.UTF8.GetBytes(pTexto)
-            Return Convert.ToBase64String(des.CreateEncryptor().TransformFinalBlock(bytes, 0, bytes.Length))
+        Using lobjMd5 As New MD5CryptoServiceProvider, lobjDes As New TripleDESCryptoServiceProvider
+            lobjDes.Mode = CipherMode.ECB
+            lobjDes.Key = lobjMd5.ComputeHash(Encoding.UTF8.GetBytes(pLlave))
+            Dim lbytTexto As Byte() = Encoding.UTF8.GetBytes(pTexto)
+            Return Convert.ToBase64String(lobjDes.CreateEncryptor().TransformFinalBlock(lbytTexto, 0, lbytTexto.Length))
         End Using
     End Function
 
     ''' <summary>Empties every input control inside the form's containers.</summary>
     Public Sub limpiarControles(ByVal frm As Control)
-        For Each c As Control In frm.Controls
-            If TypeOf c Is TextBoxBase Then
-                c.Text = ""
-            ElseIf TypeOf c Is ComboBox Then
-                CType(c, ComboBox).SelectedIndex = -1
-            ElseIf TypeOf c Is CheckBox Then
-                CType(c, CheckBox).Checked = False
-            ElseIf TypeOf c Is DateTimePicker Then
-                Dim f = CType(c, DateTimePicker)
-                f.Value = If(Date.Today < f.MinDate, f.MinDate, Date.Today)
-            ElseIf TypeOf c Is DataGridView Then
-                Dim g = CType(c, DataGridView)
-                If g.AllowUserToAddRows Then TryCast(ListBindingHelper.GetList(g.DataSource, g.DataMember), DataView)?.Table.Clear()
-            ElseIf TypeOf c Is ListView Then
-                CType(c, ListView).Items.Clear()
-            ElseIf Not TypeOf c Is ToolStrip Then
-                limpiarControles(c)
+        For Each lobjControl As Control In frm.Controls
+            If TypeOf lobjControl Is TextBoxBase Then
+                lobjControl.Text = ""
+            ElseIf TypeOf lobjControl Is ComboBox Then
+                CType(lobjControl, ComboBox).SelectedIndex = -1
+            ElseIf TypeOf lobjControl Is CheckBox Then
+                CType(lobjControl, CheckBox).Checked = False
+            ElseIf TypeOf lobjControl Is DateTimePicker Then
+                Dim lobjFecha As DateTimePicker = CType(lobjControl, DateTimePicker)
+                lobjFecha.Value = If(Date.Today < lobjFecha.MinDate, lobjFecha.MinDate, Date.Today)
+            ElseIf TypeOf lobjControl Is DataGridView Then
+                Dim lobjGrid As DataGridView = CType(lobjControl, DataGridView)
+                If lobjGrid.AllowUserToAddRows Then
+                    Dim lobjVista As DataView = TryCast(ListBindingHelper.GetList(lobjGrid.DataSource, lobjGrid.DataMember), DataView)
+                    If Not lobjVista Is Nothing Then lobjVista.Table.Clear()
+                End If
+            ElseIf TypeOf lobjControl Is ListView Then
+                CType(lobjControl, ListView).Items.Clear()
+            ElseIf Not TypeOf lobjControl Is ToolStrip Then
+                limpiarControles(lobjControl)
             End If
         Next
     End Sub
 
     ''' <summary>Enables or disables every input control inside the form's containers (not labels, containers or the toolbar).</summary>
     Public Sub habilitaDeshabilitaControles(ByVal frm As Control, ByVal pHabilitar As Boolean)
-        For Each c As Control In frm.Controls
-            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl Then
-                habilitaDeshabilitaControles(c, pHabilitar)
-            ElseIf Not (TypeOf c Is Label OrElse TypeOf c Is ToolStrip) Then
-                c.Enabled = pHabilitar
+        For Each lobjControl As Control In frm.Controls
+            If TypeOf lobjControl Is GroupBox OrElse TypeOf lobjControl Is Panel OrElse TypeOf lobjControl Is TabControl Then
+                habilitaDeshabilitaControles(lobjControl, pHabilitar)
+            ElseIf Not (TypeOf lobjControl Is Label OrElse TypeOf lobjControl Is ToolStrip) Then
+                lobjControl.Enabled = pHabilitar
             End If
         Next
     End Sub
 
     Public Sub habilitaDeshabilitaControlesPorNombre(ByVal frm As Control, ByVal pHabilitar As Boolean, ByVal pNombre As String)
-        For Each c In frm.Controls.Find(pNombre, True)
-            c.Enabled = pHabilitar
+        For Each lobjControl As Control In frm.Controls.Find(pNombre, True)
+            lobjControl.Enabled = pHabilitar
         Next
     End Sub
 
     ''' <summary>Clears the error marks of every control of the form (not the provider's own icon windows).</summary>
     Public Sub limpiarMensajeroDeError(ByVal frm As Control, ByVal pMensajero As ErrorProvider)
-        For Each c In frm.Controls.Cast(Of Control)().Where(Function(x) x.GetType().DeclaringType IsNot GetType(ErrorProvider)).ToList()
-            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel OrElse TypeOf c Is TabControl Then
-                limpiarMensajeroDeError(c, pMensajero)
+        Dim lobjControles As New List(Of Control)
+        For Each lobjControl As Control In frm.Controls
+            If Not lobjControl.GetType().DeclaringType Is GetType(ErrorProvider) Then lobjControles.Add(lobjControl)
+        Next
+        For Each lobjControl As Control In lobjControles
+            If TypeOf lobjControl Is GroupBox OrElse TypeOf lobjControl Is Panel OrElse TypeOf lobjControl Is TabControl Then
+                limpiarMensajeroDeError(lobjControl, pMensajero)
             Else
-                pMensajero.SetError(c, "")
+                pMensajero.SetError(lobjControl, "")
             End If
         Next
     End Sub
@@ -126,25 +134,31 @@ Public Module mdlGenerales
                                        ByVal pConjunto As String, ByVal pModo As String, ByVal pFiltro As String, ByVal pPadre As Object,
                                        ByVal pModal As Boolean, ByVal pControl As Object) As Collection
         If pCatalogo <> "EJBDocumentos" OrElse pOrigen <> "WS" Then Throw New NotSupportedException("Catálogo no disponible: " & pCatalogo)
-        Dim docs = WS_WSEDIV2ControlEJB.BuscaDocumentos(pTipo, PAR_ValidaUsuario.nidempresa, "1")
+        Dim lobjDocumentos As ClsDocumento() = WS_WSEDIV2ControlEJB.BuscaDocumentos(pTipo, PAR_ValidaUsuario.nidempresa, "1")
         Dim resultado As New Collection
-        If docs.Length = 0 Then Return resultado
-        Using dlg As New frmLista("Documentos de Entrada", {"Código", "Fecha de creación", "Estado"},
-                                  docs.Select(Function(d) {d.codigo_de_documento, d.fechacreacion, d.descripcion_estado_documento}))
-            If dlg.ShowDialog() <> DialogResult.OK OrElse dlg.lstElementos.SelectedIndices.Count = 0 Then Return Nothing
-            Dim elegido = docs(dlg.lstElementos.SelectedIndices(0))
-            resultado.Add(elegido.nid)
-            resultado.Add(elegido.codigo_de_documento)
+        If lobjDocumentos.Length = 0 Then Return resultado
+        Dim lobjFilas As New List(Of String())
+        For Each lobjDocumento As ClsDocumento In lobjDocumentos
+            lobjFilas.Add(New String() {lobjDocumento.codigo_de_documento, lobjDocumento.fechacreacion, lobjDocumento.descripcion_estado_documento})
+        Next
+        Using lobjDialogo As New frmLista("Documentos de Entrada", New String() {"Código", "Fecha de creación", "Estado"}, lobjFilas)
+            If lobjDialogo.ShowDialog() <> DialogResult.OK OrElse lobjDialogo.lstElementos.SelectedIndices.Count = 0 Then Return Nothing
+            Dim lobjElegido As ClsDocumento = lobjDocumentos(lobjDialogo.lstElementos.SelectedIndices(0))
+            resultado.Add(lobjElegido.nid)
+            resultado.Add(lobjElegido.codigo_de_documento)
         End Using
         Return resultado
     End Function
 
     ''' <summary>Shows the document's incidents: date, user and event.</summary>
     Public Sub mostrarIncidencias(ByVal documento As ClsDocumento)
-        Using dlg As New frmLista("Incidencias del documento " & documento.codigo_de_documento, {"Fecha", "Usuario", "Evento"},
-                                  WS_WSEDIV2ControlEJB.ConsultaIncidencias(documento.nid).Select(Function(i) {i.fecha, i.usuario, i.evento}))
-            dlg.btnCancelar.Visible = False
-            dlg.ShowDialog()
+        Dim lobjFilas As New List(Of String())
+        For Each lobjIncidencia As ClsIncidencia In WS_WSEDIV2ControlEJB.ConsultaIncidencias(documento.nid)
+            lobjFilas.Add(New String() {lobjIncidencia.fecha, lobjIncidencia.usuario, lobjIncidencia.evento})
+        Next
+        Using lobjDialogo As New frmLista("Incidencias del documento " & documento.codigo_de_documento, New String() {"Fecha", "Usuario", "Evento"}, lobjFilas)
+            lobjDialogo.btnCancelar.Visible = False
+            lobjDialogo.ShowDialog()
         End Using
     End Sub
 

@@ -4,21 +4,27 @@ Imports MdlGeneralesEX.WSEDIV2ControlEJB
 Public Class ucArchivos
     Inherits UserControl
 
-    Public lstArchivos As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True}
-    Public btnAgregar As New Button With {.Text = "Agregar", .Dock = DockStyle.Top}
+    Public lstArchivos As New ListView
+    Public btnAgregar As New Button
 
     Public Sub New()
+        lstArchivos.Dock = DockStyle.Fill
+        lstArchivos.View = View.Details
+        lstArchivos.FullRowSelect = True
+        btnAgregar.Text = "Agregar"
+        btnAgregar.Dock = DockStyle.Top
         lstArchivos.Columns.Add("Archivo", 200)
         lstArchivos.Columns.Add("Descripción", 260)
-        Controls.AddRange({lstArchivos, btnAgregar})
+        Controls.AddRange(New Control() {lstArchivos, btnAgregar})
         AddHandler btnAgregar.Click, AddressOf Agregar
     End Sub
 
     Private Sub Agregar(ByVal sender As Object, ByVal e As EventArgs)
-        Using dlg As New OpenFileDialog With {.Multiselect = True}
-            If dlg.ShowDialog() = DialogResult.OK Then
-                For Each ruta In dlg.FileNames
-                    AgregarArchivo(ruta)
+        Using lobjDialogo As New OpenFileDialog
+            lobjDialogo.Multiselect = True
+            If lobjDialogo.ShowDialog() = DialogResult.OK Then
+                For Each strRuta As String In lobjDialogo.FileNames
+                    AgregarArchivo(strRuta)
                 Next
             End If
         End Using
@@ -26,7 +32,9 @@ Public Class ucArchivos
 
     ''' <summary>Lists a local file to be sent with the document.</summary>
     Public Sub AgregarArchivo(ByVal ruta As String)
-        lstArchivos.Items.Add(New ListViewItem({IO.Path.GetFileName(ruta), ruta}) With {.Tag = ruta})
+        Dim lobjElemento As New ListViewItem(New String() {IO.Path.GetFileName(ruta), ruta})
+        lobjElemento.Tag = ruta
+        lstArchivos.Items.Add(lobjElemento)
     End Sub
 
     Public Function Cuantos() As Integer
@@ -41,8 +49,11 @@ Public Class ucArchivos
     ''' <summary>Replaces the list with the document's stored files.</summary>
     Public Sub agregarArchivos(ByVal archivos As ClsArchivo())
         lstArchivos.Items.Clear()
-        For Each a In If(archivos, New ClsArchivo() {})
-            lstArchivos.Items.Add(New ListViewItem({a.nombre, a.descripcion}) With {.Tag = a.descripcion})
+        If archivos Is Nothing Then Return
+        For Each lobjArchivo As ClsArchivo In archivos
+            Dim lobjElemento As New ListViewItem(New String() {lobjArchivo.nombre, lobjArchivo.descripcion})
+            lobjElemento.Tag = lobjArchivo.descripcion
+            lstArchivos.Items.Add(lobjElemento)
         Next
     End Sub
 

@@ -5,11 +5,13 @@ Public Class ucVehiculos
     Inherits UserControl
 
     Private ReadOnly tabla As New DataTable("Vehiculos")
-    Public dgvVehiculos As New DataGridView With {.Dock = DockStyle.Fill, .DataSource = tabla}
+    Public dgvVehiculos As New DataGridView
 
     Public Sub New()
-        For Each col In {"Placa", "Marca", "Modelo", "Serie"}
-            tabla.Columns.Add(col)
+        dgvVehiculos.Dock = DockStyle.Fill
+        dgvVehiculos.DataSource = tabla
+        For Each strColumna As String In New String() {"Placa", "Marca", "Modelo", "Serie"}
+            tabla.Columns.Add(strColumna)
         Next
         tabla.Columns.Add("Toneladas", GetType(Decimal))
         Controls.Add(dgvVehiculos)
@@ -46,9 +48,10 @@ Public Class ucVehiculos
     ''' <summary>Replaces the rows with the document's vehicles.</summary>
     Public Sub AgregarVehiculos(ByVal vehiculos As ClsAduanaMultipleVehiculos())
         tabla.Clear()
-        For Each v In If(vehiculos, New ClsAduanaMultipleVehiculos() {})
-            tabla.Rows.Add(v.placa_de_Vehiculo, v.marca_de_Vehiculo, v.modelo_de_Vehiculo, "",
-                           If(String.IsNullOrEmpty(v.vehiculos_de_cargaPesada), 0D, CDec(v.vehiculos_de_cargaPesada)))
+        If vehiculos Is Nothing Then Return
+        For Each lobjVehiculo As ClsAduanaMultipleVehiculos In vehiculos
+            tabla.Rows.Add(lobjVehiculo.placa_de_Vehiculo, lobjVehiculo.marca_de_Vehiculo, lobjVehiculo.modelo_de_Vehiculo, "",
+                           If(String.IsNullOrEmpty(lobjVehiculo.vehiculos_de_cargaPesada), 0D, CDec(lobjVehiculo.vehiculos_de_cargaPesada)))
         Next
     End Sub
 

@@ -7,14 +7,15 @@ Public Module Programa
     Public AccionInicial As enumAccionesDeDocumento = enumAccionesDeDocumento.sinAccion
 
     Public Sub Main(ByVal args As String())
-        Dim usuario = "1"
-        For i = 0 To args.Length - 2
-            If args(i) = "--usuario" Then usuario = args(i + 1)
-            If args(i) = "--accion" Then AccionInicial = CType([Enum].Parse(GetType(enumAccionesDeDocumento), args(i + 1)), enumAccionesDeDocumento)
+        Dim strUsuario As String = "1"
+        Dim lintIndice As Integer
+        For lintIndice = 0 To args.Length - 2
+            If args(lintIndice) = "--usuario" Then strUsuario = args(lintIndice + 1)
+            If args(lintIndice) = "--accion" Then AccionInicial = CType([Enum].Parse(GetType(enumAccionesDeDocumento), args(lintIndice + 1)), enumAccionesDeDocumento)
         Next
         Application.EnableVisualStyles()
-        If Not IniciarSesion(usuario) Then
-            MsgBox("Usuario desconocido: " & usuario)
+        If Not IniciarSesion(strUsuario) Then
+            MsgBox("Usuario desconocido: " & strUsuario)
             Return
         End If
         FPrincipal = New frmPrincipal
@@ -23,10 +24,15 @@ Public Module Programa
 
     ''' <summary>Fills the session user from the service's record; False when the user is unknown.</summary>
     Public Function IniciarSesion(ByVal nidusuario As String) As Boolean
-        Dim u = WS_WSEDIV2ControlEJB.ConsultaUsuario(nidusuario)
-        If u Is Nothing Then Return False
-        PAR_ValidaUsuario = New clValidaUsuario With {.nidempresa = u.nidempresa, .nidusuario = u.nidusuario,
-            .NUsuario = u.nombre & " " & u.apellido_Paterno & " " & u.apellido_Materno, .patente = u.patente, .roles = u.roles}
+        Dim lobjUsuario As MdlGeneralesEX.WSEDIV2ControlEJB.ClsUsuario = WS_WSEDIV2ControlEJB.ConsultaUsuario(nidusuario)
+        If lobjUsuario Is Nothing Then Return False
+        Dim lobjSesion As New clValidaUsuario
+        lobjSesion.nidempresa = lobjUsuario.nidempresa
+        lobjSesion.nidusuario = lobjUsuario.nidusuario
+        lobjSesion.NUsuario = lobjUsuario.nombre & " " & lobjUsuario.apellido_Paterno & " " & lobjUsuario.apellido_Materno
+        lobjSesion.patente = lobjUsuario.patente
+        lobjSesion.roles = lobjUsuario.roles
+        PAR_ValidaUsuario = lobjSesion
         Return True
     End Function
 
