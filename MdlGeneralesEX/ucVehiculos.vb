@@ -5,7 +5,7 @@ Public Class ucVehiculos
     Inherits UserControl
 
     Private ReadOnly tabla As New DataTable("Vehiculos")
-    Public dgvVehiculos As New DataGridView
+    Public dgvVehiculos As DataGridView = New GridVehiculos
 
     Public Sub New()
         dgvVehiculos.Dock = DockStyle.Fill
@@ -61,4 +61,41 @@ Public Class ucVehiculos
         dgvVehiculos.AllowUserToAddRows = False
         dgvVehiculos.AllowUserToDeleteRows = False
     End Sub
+
+    ''' <summary>
+    ''' Under Mono, moving onto the new-row line of a grid bound to a DataTable starts an add-new that starts a
+    ''' second one, which saves the first as an empty row. Here no add-new starts: the row is added to the table
+    ''' when the user begins to type in that line, and the binding position's answer to the move is ignored.
+    ''' </summary>
+    Private Class GridVehiculos
+        Inherits DataGridView
+
+        Private blnMoviendoALaNueva As Boolean
+
+        Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+        End Sub
+
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean,
+                                                               ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            If blnMoviendoALaNueva Then Return False
+            blnMoviendoALaNueva = rowIndex >= 0 AndAlso rowIndex = NewRowIndex
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                blnMoviendoALaNueva = False
+            End Try
+        End Function
+
+        Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+            If e.RowIndex = NewRowIndex Then
+                e.Cancel = True
+                Dim lobjTabla As DataTable = CType(DataSource, DataTable)
+                lobjTabla.Rows.Add(lobjTabla.NewRow()) ' it takes the new-row line's index
+                CurrentCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+                BeginEdit(True)
+                Return
+            End If
+            MyBase.OnCellBeginEdit(e)
+        End Sub
+    End Class
 End Class

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>Job 10: attached files and vehicles are saved with the request and come back with it.</summary>
 Public Class PruebasArchivosVehiculos
@@ -53,5 +54,32 @@ Public Class PruebasArchivosVehiculos
         Assert.False(f.UcVehiculos1.dgvVehiculos.ReadOnly)
         Entrar("5")
         Assert.True(Abrir(codigo).UcVehiculos1.dgvVehiculos.ReadOnly)
+    End Sub
+
+    ''' <summary>Calls a protected member of the grid, as its window's mouse and key messages do.</summary>
+    Private Shared Function Llamar(ByVal grid As DataGridView, ByVal nombre As String, ByVal ParamArray argumentos As Object()) As Object
+        Return GetType(DataGridView).GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, argumentos)
+    End Function
+
+    <Fact>
+    Public Sub UnClicEnLaFilaNuevaYTeclearAgregaSoloElVehiculoTecleado()
+        Entrar("1")
+        Dim f = Nuevo()
+        Llenar(f)
+        Dim grid = f.UcVehiculos1.dgvVehiculos
+        Dim celda = grid.GetCellDisplayRectangle(0, grid.NewRowIndex, False)
+        Llamar(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, celda.X + 5, celda.Y + 5, 0))
+        Assert.Equal(0, f.UcVehiculos1.Cuantos())
+        For Each valor In {"ABC123", "KENWORTH", "T800", "S1", "20"}
+            For Each letra In valor
+                Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H100, New IntPtr(Asc(Char.ToUpper(letra))), IntPtr.Zero))
+                Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H102, New IntPtr(Asc(letra)), IntPtr.Zero))
+            Next
+            Llamar(grid, "ProcessDialogKey", Keys.Tab)
+        Next
+        Grabar(f)
+        Dim vehiculos = Almacenado(f.txtCodigo.Text).documentoAduanaMultiple(0).aduanaMultipleVehiculos
+        Assert.Equal({"ABC123 KENWORTH T800 20"}, vehiculos.Select(Function(v) v.placa_de_Vehiculo & " " & v.marca_de_Vehiculo & " " &
+                                                                              v.modelo_de_Vehiculo & " " & v.vehiculos_de_cargaPesada))
     End Sub
 End Class
