@@ -89,6 +89,7 @@ Public Class ucVehiculos
         Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
             If e.RowIndex = NewRowIndex Then
                 e.Cancel = True
+                blnMoviendoALaNueva = False ' a click on the current cell begins the edit inside that move: let the move into the added row through
                 Dim lobjTabla As DataTable = CType(DataSource, DataTable)
                 lobjTabla.Rows.Add(lobjTabla.NewRow()) ' it takes the new-row line's index
                 CurrentCell = Rows(e.RowIndex).Cells(e.ColumnIndex)

@@ -61,25 +61,36 @@ Public Class PruebasArchivosVehiculos
         Return GetType(DataGridView).GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, argumentos)
     End Function
 
-    <Fact>
-    Public Sub UnClicEnLaFilaNuevaYTeclearAgregaSoloElVehiculoTecleado()
-        Entrar("1")
-        Dim f = Nuevo()
-        Llenar(f)
-        Dim grid = f.UcVehiculos1.dgvVehiculos
+    Private Shared Sub ClicEnLaFilaNueva(ByVal grid As DataGridView)
         Dim celda = grid.GetCellDisplayRectangle(0, grid.NewRowIndex, False)
         Llamar(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, celda.X + 5, celda.Y + 5, 0))
-        Assert.Equal(0, f.UcVehiculos1.Cuantos())
-        For Each valor In {"ABC123", "KENWORTH", "T800", "S1", "20"}
+    End Sub
+
+    Private Shared Sub Teclear(ByVal grid As DataGridView, ByVal ParamArray valores As String())
+        For Each valor In valores
             For Each letra In valor
                 Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H100, New IntPtr(Asc(Char.ToUpper(letra))), IntPtr.Zero))
                 Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H102, New IntPtr(Asc(letra)), IntPtr.Zero))
             Next
             Llamar(grid, "ProcessDialogKey", Keys.Tab)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub UnClicEnLaFilaNuevaYTeclearAgregaSoloElVehiculoTecleado()
+        Entrar("1")
+        Dim f = Nuevo()
+        Llenar(f)
+        Dim grid = f.UcVehiculos1.dgvVehiculos
+        ClicEnLaFilaNueva(grid)
+        Assert.Equal(0, f.UcVehiculos1.Cuantos())
+        ClicEnLaFilaNueva(grid) ' a second click on the current new-row cell starts editing
+        Teclear(grid, "ABC123", "KENWORTH", "T800", "S1", "20")
+        ClicEnLaFilaNueva(grid)
+        Teclear(grid, "XYZ987", "VOLVO", "FH", "S2", "15")
         Grabar(f)
         Dim vehiculos = Almacenado(f.txtCodigo.Text).documentoAduanaMultiple(0).aduanaMultipleVehiculos
-        Assert.Equal({"ABC123 KENWORTH T800 20"}, vehiculos.Select(Function(v) v.placa_de_Vehiculo & " " & v.marca_de_Vehiculo & " " &
-                                                                              v.modelo_de_Vehiculo & " " & v.vehiculos_de_cargaPesada))
+        Assert.Equal({"ABC123 KENWORTH T800 20", "XYZ987 VOLVO FH 15"},
+                     vehiculos.Select(Function(v) v.placa_de_Vehiculo & " " & v.marca_de_Vehiculo & " " & v.modelo_de_Vehiculo & " " & v.vehiculos_de_cargaPesada))
     End Sub
 End Class
