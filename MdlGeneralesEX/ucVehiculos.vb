@@ -66,13 +66,37 @@ Public Class ucVehiculos
     ''' Under Mono, moving onto the new-row line of a grid bound to a DataTable starts an add-new that starts a
     ''' second one, which saves the first as an empty row. Here no add-new starts: the row is added to the table
     ''' when the user begins to type in that line, and the binding position's answer to the move is ignored.
+    ''' A row so added and left with every cell empty is taken out again, as a standard grid drops an untouched new row.
     ''' </summary>
     Private Class GridVehiculos
         Inherits DataGridView
 
         Private blnMoviendoALaNueva As Boolean
+        Private filaAgregada As DataGridViewRow ' the row added on the new-row line, until the user leaves it
 
         Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+        End Sub
+
+        ''' <summary>The user has left the added row: it is taken out of the table if every cell is empty.</summary>
+        Private Sub QuitarFilaVacia()
+            Dim lobjFila As DataGridViewRow = filaAgregada
+            filaAgregada = Nothing
+            If lobjFila Is Nothing OrElse Not Rows.Contains(lobjFila) Then Return
+            For Each lobjCelda As DataGridViewCell In lobjFila.Cells
+                If Convert.ToString(lobjCelda.Value) <> "" Then Return
+            Next
+            CType(lobjFila.DataBoundItem, DataRowView).Delete()
+            If CurrentCell IsNot Nothing Then CurrentCell = CurrentCell ' the current cell's address follows the rows that moved up
+        End Sub
+
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            MyBase.OnLeave(e)
+            QuitarFilaVacia()
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Focus() ' after an edit left for another field, the click alone does not bring the keys back to the grid
+            MyBase.OnMouseDown(e)
         End Sub
 
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean,
@@ -83,6 +107,8 @@ Public Class ucVehiculos
                 Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             Finally
                 blnMoviendoALaNueva = False
+                ' the move's callers go on with its row index: the left row goes once they are done
+                If filaAgregada IsNot Nothing AndAlso filaAgregada IsNot CurrentRow Then BeginInvoke(New MethodInvoker(AddressOf QuitarFilaVacia))
             End Try
         End Function
 
@@ -93,6 +119,7 @@ Public Class ucVehiculos
                 Dim lobjTabla As DataTable = CType(DataSource, DataTable)
                 lobjTabla.Rows.Add(lobjTabla.NewRow()) ' it takes the new-row line's index
                 CurrentCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+                filaAgregada = CurrentRow
                 BeginEdit(True)
                 Return
             End If

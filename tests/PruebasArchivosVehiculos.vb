@@ -76,6 +76,14 @@ Public Class PruebasArchivosVehiculos
         Next
     End Sub
 
+    ''' <summary>A click on a row's header, through the window's mouse messages as a user's click.</summary>
+    Private Shared Sub ClicEnElEncabezado(ByVal grid As DataGridView, ByVal fila As Integer)
+        Dim posicion = New IntPtr((grid.GetCellDisplayRectangle(0, fila, False).Y + 5) << 16 Or 5)
+        For Each mensaje In {&H201, &H202}
+            Llamar(grid, "WndProc", Message.Create(grid.Handle, mensaje, New IntPtr(1), posicion))
+        Next
+    End Sub
+
     <Fact>
     Public Sub UnClicEnLaFilaNuevaYTeclearAgregaSoloElVehiculoTecleado()
         Entrar("1")
@@ -88,9 +96,15 @@ Public Class PruebasArchivosVehiculos
         Teclear(grid, "ABC123", "KENWORTH", "T800", "S1", "20")
         ClicEnLaFilaNueva(grid)
         Teclear(grid, "XYZ987", "VOLVO", "FH", "S2", "15")
+        ClicEnLaFilaNueva(grid) ' the edit gesture, left untouched for another field: its row goes
+        f.txtNombrePropietario.Focus()
+        Assert.Equal(2, f.UcVehiculos1.Cuantos())
+        ClicEnElEncabezado(grid, 0)
+        Assert.True(grid.Focused) ' the Delete key reaches the grid
+        Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero))
         Grabar(f)
         Dim vehiculos = Almacenado(f.txtCodigo.Text).documentoAduanaMultiple(0).aduanaMultipleVehiculos
-        Assert.Equal({"ABC123 KENWORTH T800 20", "XYZ987 VOLVO FH 15"},
+        Assert.Equal({"XYZ987 VOLVO FH 15"},
                      vehiculos.Select(Function(v) v.placa_de_Vehiculo & " " & v.marca_de_Vehiculo & " " & v.modelo_de_Vehiculo & " " & v.vehiculos_de_cargaPesada))
     End Sub
 End Class
