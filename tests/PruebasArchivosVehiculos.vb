@@ -98,7 +98,8 @@ Public Class PruebasArchivosVehiculos
         Teclear(grid, "XYZ987", "VOLVO", "FH", "S2", "15")
         ClicEnLaFilaNueva(grid) ' the edit gesture, left untouched for another field: its row goes
         f.txtNombrePropietario.Focus()
-        Assert.Equal(2, f.UcVehiculos1.Cuantos())
+        Assert.Equal({"ABC123 KENWORTH 20", "XYZ987 VOLVO 15"}, Enumerable.Range(0, f.UcVehiculos1.Cuantos()).Select(Function(i) f.UcVehiculos1.Placa(i) & " " &
+                                                                                                          f.UcVehiculos1.Marca(i) & " " & f.UcVehiculos1.toneladas(i)))
         ClicEnElEncabezado(grid, 0)
         Assert.True(grid.Focused) ' the Delete key reaches the grid
         Llamar(grid, "ProcessKeyEventArgs", Message.Create(grid.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero))
