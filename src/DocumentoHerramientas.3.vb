@@ -168,12 +168,12 @@ Partial Public Class DocumentoHerramientas
     End Sub
     Public Sub Nuevo()
 
-        ' The document is replaced before the permission check. A refused user is still left with
-        ' an empty ClsDocumento, and EnlazarControles binds it at the end either way.
-        gobjEJBDocumento = New WSEDIV2ControlEJB.ClsDocumento
+        ' The document is replaced only after the permission check, so a refused user keeps the
+        ' document on screen. EnlazarControles runs at the end either way.
         Dim bCancelEvent As Boolean = True
         'Validamso Los Permisos del Usuario
         If validaPermisoDeCreacion(mdlGenerales.enumTipoDocumento.EntradaHerramienta) Then
+            gobjEJBDocumento = New WSEDIV2ControlEJB.ClsDocumento
             Me.fechaInicio.MinDate = Today
             Me.fechaFin.MinDate = DateTime.Today
             ' The document takes the user's company so that the company check in

@@ -89,18 +89,17 @@ Partial Public Class DocumentoHerramientas
                 error_ = 1
                 Exit For
             End If
-            'INICIO DE VALIDACIÓN PARA SUPERVISOR
-            If pTipoRolDocumento = 5 Then
-                ' Role 5 must write supervisor comments. Focus moves to that field so the user can
-                ' type them at once.
-                If txtobservacionessupervisor.TextLength = 0 Then
-                    errorProviderForm.SetError(txtobservacionessupervisor, "Comentarios del Supervisor Obligatorios")
-                    txtobservacionessupervisor.Focus()
-                    error_ = 1
-                    Exit For
-                End If
-            End If
         Next i
+        'INICIO DE VALIDACIÓN PARA SUPERVISOR
+        If pTipoRolDocumento = 5 Then
+            ' Role 5 must write supervisor comments, whether or not the grid has rows. Focus moves
+            ' to that field so the user can type them at once.
+            If txtobservacionessupervisor.TextLength = 0 Then
+                errorProviderForm.SetError(txtobservacionessupervisor, "Comentarios del Supervisor Obligatorios")
+                txtobservacionessupervisor.Focus()
+                error_ = 1
+            End If
+        End If
         ' The result is 0 when every check passed and 1 when any failed.
         Return error_
     End Function
@@ -257,7 +256,8 @@ Partial Public Class DocumentoHerramientas
                     Catch ex As Exception
                         ' Failures are reported but not rethrown. Execution still reaches the
                         ' refresh below, and the method returns False through the CBool
-                        ' conversion.
+                        ' conversion, also when the update succeeded but storing a file failed.
+                        resultadoActualizacionWS = ""
                         MsgBox("Error en actualizacion de documento, verifique su conecxión de internet" & vbCrLf & _
                                     "Código:clDocumento(2)")
                     End Try
@@ -277,8 +277,8 @@ Partial Public Class DocumentoHerramientas
             obtenerDocumento(CInt(gobjEJBDocumento.nid))
 
             ' The service must return text that CBool accepts, such as "True" or "False". An empty
-            ' reply, which is what remains when the call threw above, makes CBool throw, so the
-            ' outer handler returns False.
+            ' reply, which is what remains when the call or storing a file threw above, makes
+            ' CBool throw, so the outer handler returns False.
             resultado = CBool(resultadoActualizacionWS)
         Catch es As Exception
             resultado = False
@@ -304,7 +304,7 @@ Partial Public Class DocumentoHerramientas
     ''' <returns>boolean</returns>
     Private Function validaExistenciaDeDocumento() As Boolean
         Dim resultado As Boolean = True
-        If gobjEJBDocumento.nid <> "" And gobjEJBDocumento.nid = "" Then
+        If gobjEJBDocumento.nid = "" Then
             resultado = False
         End If
         Return resultado
@@ -312,7 +312,7 @@ Partial Public Class DocumentoHerramientas
 
     ''' <summary>
     ''' Builds a new document from the form and sends it as an insert. Returns False when no nid is
-    ''' obtained or when any step throws.
+    ''' obtained, when the service refuses the insert or when any step throws.
     ''' </summary>
     Private Function CrearDocumento() As Boolean
         Dim resultadoCreacion As Boolean = False
@@ -426,16 +426,17 @@ Partial Public Class DocumentoHerramientas
                 ' ValidaUsuario.
                 PAR_ClsValidaUsuario.nidempresa = PAR_ValidaUsuario.nidempresa
                 PAR_ClsValidaUsuario.nidusuario = PAR_ValidaUsuario.nidusuario
-                ' "I" inserts, while the update path sends "U". The reply is not inspected, so
-                ' creation counts as successful whenever this call and ArchivosActualizaLista
-                ' return without an exception.
+                ' "I" inserts, while the update path sends "U". As there, the reply must be text
+                ' that CBool accepts, and creation counts as successful only when it is True.
                 resultadowebmethod = WS_WSEDIV2ControlEJB.AduanaMultipleDocumento(gobjEJBDocumento.documentoAduanaMultiple(0), "I", PAR_ClsValidaUsuario, PCifrado)
 
 
-                ' After the insert, the loaded files are attached without the company check that
-                ' the update applies.
-                ArchivosActualizaLista()
-                resultadoCreacion = True
+                ' After a successful insert, the loaded files are attached without the company
+                ' check that the update applies.
+                If CBool(resultadowebmethod) Then
+                    ArchivosActualizaLista()
+                    resultadoCreacion = True
+                End If
             Else
                 gEstadoDocumentoActual = enumEstadoDeDocumento.sinDatos
                 resultadoCreacion = False

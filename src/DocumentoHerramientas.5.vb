@@ -170,9 +170,9 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
 
 
     Private Sub txtCodigoDocumentoEntrada_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtCodigoDocumentoEntrada.MouseDoubleClick
-        ' A blank code opens nothing. CInt throws if the nid box is not numeric, and nothing here
-        ' catches it.
-        If txtCodigoDocumentoEntrada.Text.Trim.Length > 0 Then
+        ' A blank code or an empty nid box opens nothing. CInt throws if the nid box is not
+        ' numeric, and nothing here catches it.
+        If txtCodigoDocumentoEntrada.Text.Trim.Length > 0 And txtNidDocEntrada.Text.Trim.Length > 0 Then
 
             Dim lobjDocumento As New clDocumento1
             Dim lfrmDocumento As New DocumentoHerramientas

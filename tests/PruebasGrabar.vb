@@ -27,6 +27,17 @@ Public Class PruebasGrabar
                      material.aduanaMultipleMaterialDet.Select(Function(m) m.descripcion_de_Material & " " & m.cantidad & " " & m.unidad_de_medida & " " & m.destino_procedencia))
         Assert.Equal("ABC123 KENWORTH T800 20", String.Join(" ", From v In datos.aduanaMultipleVehiculos
                                                                Select v.placa_de_Vehiculo & " " & v.marca_de_Vehiculo & " " & v.modelo_de_Vehiculo & " " & v.vehiculos_de_cargaPesada))
+
+        ' An insert that the service refuses is no creation, and the next Grabar tries again.
+        f = Nuevo()
+        Llenar(f)
+        Mod_valmelix.PAR_ControlMensajes.CifradoDocumento = "otra llave"
+        Grabar(f)
+        Assert.Equal("Problemas al Crear el Documento, Verifique el Numero de Viaje", Mensajes(1))
+        Mod_valmelix.PAR_ControlMensajes.CifradoDocumento = WS_WSEDIV2ControlEJB.LlaveCifradoDocumento
+        Grabar(f)
+        Assert.Equal("Documento creado con éxito, No olvide Firmar", Mensajes.Last())
+        Assert.Equal("LLAVE DE IMPACTO", Almacenado(f.txtCodigo.Text).documentoAduanaMultiple(0).aduanaMultipleMaterial(0).aduanaMultipleMaterialDet(0).descripcion_de_Material)
     End Sub
 
     <Fact>

@@ -23,9 +23,18 @@ Public Class PruebasNuevo
 
     <Fact>
     Public Sub UnUsuarioDeLaApiNoCreaSolicitudes()
+        Entrar("1")
+        Dim codigo = Creada()
         Entrar("4")
         Dim f = Nuevo()
-        Assert.Equal({"El Documento no debe ser creado por miembros de API"}, Mensajes)
+        Assert.Equal("El Documento no debe ser creado por miembros de API", Mensajes.Last())
         Assert.False(f.txtNombrePropietario.Enabled)
+
+        ' Refused on an open request, Nuevo leaves that request to work on.
+        f = Abrir(codigo)
+        f.BarraSuperior1.tlbarBtnNuevo.PerformClick()
+        Assert.Equal("El Documento no debe ser creado por miembros de API", Mensajes.Last())
+        f.BarraSuperior1.tlbarBtnRechazar.PerformClick()
+        Assert.Equal("Rechazado", Almacenado(codigo).descripcion_estado_documento)
     End Sub
 End Class
