@@ -359,11 +359,11 @@ Partial Public Class DocumentoHerramientas
         'Controles de Verificación Formato de Impresion
         'Construyendo el Reporte de Impresión
         Try
-            Dim Placatanque As String
-            Dim Marcastanque As String
-            Dim Modelostanque As String
-            Dim Serietanque As String
-            Dim piedra As Integer
+            Dim PlacaVehiculo As String
+            Dim MarcaVehiculo As String
+            Dim ModeloVehiculo As String
+            Dim SerieVehiculo As String
+            Dim ToneladasVehiculo As Integer
 
 
             Dim FrmImp As New MdlGeneralesEX.FormaDeImpresion
@@ -381,15 +381,15 @@ Partial Public Class DocumentoHerramientas
             ' The table is emptied first so that printing twice does not duplicate vehicle rows.
             DS_Auxiliar1.RelacionVehiculos.Clear()
             For x = 0 To UcVehiculos1.Cuantos() - 1
-                Placatanque = UcVehiculos1.Placa(x)
-                Marcastanque = UcVehiculos1.Marca(x)
-                Modelostanque = UcVehiculos1.Modelo(x)
-                Serietanque = UcVehiculos1.Serie(x)
-                ' piedra is an Integer, so a fractional tonnage would be rounded before CStr. VB
-                ' rounds halves to even, so 2.5 becomes 2.
-                piedra = UcVehiculos1.toneladas(x)
+                PlacaVehiculo = UcVehiculos1.Placa(x)
+                MarcaVehiculo = UcVehiculos1.Marca(x)
+                ModeloVehiculo = UcVehiculos1.Modelo(x)
+                SerieVehiculo = UcVehiculos1.Serie(x)
+                ' ToneladasVehiculo is an Integer, so a fractional tonnage would be rounded before
+                ' CStr. VB rounds halves to even, so 2.5 becomes 2.
+                ToneladasVehiculo = UcVehiculos1.toneladas(x)
 
-                DS_Auxiliar1.RelacionVehiculos.AddRelacionVehiculosRow(Placatanque, Marcastanque, Modelostanque, Serietanque, CStr(piedra))
+                DS_Auxiliar1.RelacionVehiculos.AddRelacionVehiculosRow(PlacaVehiculo, MarcaVehiculo, ModeloVehiculo, SerieVehiculo, CStr(ToneladasVehiculo))
             Next
             ' AcceptChanges marks the rebuilt rows as unchanged before they reach the report.
             DS_Auxiliar1.AcceptChanges()

@@ -68,10 +68,10 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
 
             ' With zero detail rows the grid ends empty. The owner, work description and
             ' destination boxes are only filled inside the loop, so they keep their previous text.
-            Dim dd As Integer = gobjEJBDocumento.documentoAduanaMultiple(0).aduanaMultipleMaterial(0).aduanaMultipleMaterialDet.Length
+            Dim cantidadDeDetalles As Integer = gobjEJBDocumento.documentoAduanaMultiple(0).aduanaMultipleMaterial(0).aduanaMultipleMaterialDet.Length
 
             DS_Auxiliar1.Tables("RelacionHerramientas").Clear()
-            For i As Integer = 0 To dd - 1
+            For i As Integer = 0 To cantidadDeDetalles - 1
                 txtNombrePropietario.Text = gobjEJBDocumento.documentoAduanaMultiple(0).aduanaMultipleMaterial(0).nombre_del_propietario.ToString
                 txtDesTrabajo.Text = gobjEJBDocumento.documentoAduanaMultiple(0).aduanaMultipleMaterial(0).descripcion_de_trabajos.ToString
                 ' The destination always comes from the first detail row, not from row i.
@@ -144,10 +144,10 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
     End Sub
 
 
-    Private Sub documentoComputo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' obj is typed Object, so EjecutarConsulta is bound at run time.
-        If Not obj Is Nothing Then
-            obj.EjecutarConsulta()
+    Private Sub DocumentoHerramientas_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' objPadre is typed Object, so EjecutarConsulta is bound at run time.
+        If Not objPadre Is Nothing Then
+            objPadre.EjecutarConsulta()
         End If
     End Sub
 
@@ -191,13 +191,13 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
     ''' of a shorter next month.
     ''' </summary>
     Public Function validaPeriodo() As Boolean
-        Dim vaFechaMqaxima, vaFechaDiaSiguiente As Date
+        Dim vaFechaMaxima, vaFechaDiaSiguiente As Date
         Dim lbln_result As Boolean = False
 
         If fechaFin.Value >= fechaInicio.Value Then
             vaFechaDiaSiguiente = DateAdd(DateInterval.Day, 1, CDate(fechaInicio.Value))
-            vaFechaMqaxima = DateAdd(DateInterval.Month, 1, CDate(fechaInicio.Value))
-            If fechaFin.Value >= vaFechaDiaSiguiente And fechaFin.Value <= vaFechaMqaxima Then
+            vaFechaMaxima = DateAdd(DateInterval.Month, 1, CDate(fechaInicio.Value))
+            If fechaFin.Value >= vaFechaDiaSiguiente And fechaFin.Value <= vaFechaMaxima Then
                 lbln_result = True
             Else
                 lbln_result = False

@@ -21,8 +21,8 @@ Partial Public Class DocumentoHerramientas
         ' created on the line above.
         PAR_ControlMensajes = PAR_ControlMensajes.ActualizaControlMensajes
 
-        ' Set before the Try, so obj holds the parent even when loading fails.
-        obj = pParent
+        ' Set before the Try, so objPadre holds the parent even when loading fails.
+        objPadre = pParent
         Try
             limpiarControles(Me)
             ' State, parent, role and type must be stored before the button and capture setup

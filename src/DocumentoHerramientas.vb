@@ -73,9 +73,9 @@ Partial Public Class DocumentoHerramientas
     Friend WithEvents UcVehiculos1 As MdlGeneralesEX.ucVehiculos
 
     ''' <summary>
-    ''' This field is created with the form, so it is never Nothing while the form exists.
+    ''' The parent given to Init, whose query runs again when the form closes.
     ''' </summary>
-    Private obj As Object = New Object()
+    Private objPadre As Object = New Object()
     Private tipoEquipo As Integer
     Private tipoMaterial As Integer
     Private tipoHerramienta As Integer
