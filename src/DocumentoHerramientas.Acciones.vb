@@ -95,7 +95,7 @@ Partial Public Class DocumentoHerramientas
                 gridRelacionEquipo.Enabled = True
                 gridRelacionEquipo.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.False
 
-                If tieneElRolUsuario(5) Then
+                If tieneElRolUsuario(enumRolesUsuario.Supervisor_Escritura) Then
                     txtobservacionessupervisor.Enabled = True
                     txtobservacionessupervisor.ReadOnly = False
                 End If
@@ -170,7 +170,6 @@ Partial Public Class DocumentoHerramientas
 
         ' The document is replaced only after the permission check, so a refused user keeps the
         ' document on screen. EnlazarControles runs at the end either way.
-        Dim bCancelEvent As Boolean = True
         'Validamso Los Permisos del Usuario
         If validaPermisoDeCreacion(mdlGenerales.enumTipoDocumento.EntradaHerramienta) Then
             gobjEJBDocumento = New WSEDIV2ControlEJB.ClsDocumento
@@ -197,10 +196,8 @@ Partial Public Class DocumentoHerramientas
             End If
             Me.fechaInicio.MinDate = DateTime.Today
             Me.fechaFin.MinDate = DateTime.Today
-            bCancelEvent = True
         Else
             MsgBox("El Documento no debe ser creado por miembros de API")
-            bCancelEvent = False
         End If
         ' This runs whether or not creation was allowed.
         EnlazarControles()
@@ -273,9 +270,9 @@ Partial Public Class DocumentoHerramientas
                     MsgBox("Documento creado con éxito, No olvide Firmar")
                     gblnHuboCambios = True
                 Else
-                    ' Only the stored state goes back to 0. gEstadoDocumentoActual stays EnCurso,
-                    ' so the next Guardar tries CrearDocumento again instead of updating.
-                    gobjEJBDocumento.nidestado_documento = 0
+                    ' Only the stored state goes back to nuevoDocumento. gEstadoDocumentoActual stays
+                    ' EnCurso, so the next Guardar tries CrearDocumento again instead of updating.
+                    gobjEJBDocumento.nidestado_documento = mdlGenerales.enumEstadoDeDocumento.nuevoDocumento
                     MsgBox("Problemas al Crear el Documento, Verifique el Numero de Viaje")
                 End If
             ElseIf gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.Etapa1 Or gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.Rechazado Then
@@ -310,7 +307,6 @@ Partial Public Class DocumentoHerramientas
             Me.EnlazarControles()
             Me.mostrarDatos()
             'Validamso Los Permisos del Usuario
-            Dim bCancelEvent As Boolean = True
             If validaPermisoDeCreacion(mdlGenerales.enumTipoDocumento.EntradaHerramienta) Then
                 ' The copy takes the current user's company. A document from another company
                 ' therefore becomes editable once it is copied.
@@ -343,10 +339,8 @@ Partial Public Class DocumentoHerramientas
                 txtReferenciaAduana.Clear()
                 txtobservacionessupervisor.Clear()
 
-                bCancelEvent = True
             Else
                 MsgBox("El Documento no debe ser creado por miembros de API")
-                bCancelEvent = False
             End If
 
 

@@ -10,7 +10,6 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
             ' The nid is encrypted with the CifradoDocumentoPlaneacion key and sent alongside the
             ' plain nid.
             lobjCifrado.PCifrado = Encriptado(PAR_ControlMensajes.CifradoDocumentoPlaneacion, CStr(nid))
-            Dim ldocumento As New WSEDIV2ControlEJB.AduanaMultipleDocumento
 
             ' The shared PAR_ClsValidaUsuario is refilled from the logged-in user before each
             ' call, so it carries the current company and user.
@@ -84,9 +83,9 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
             ' additions.
             DS_Auxiliar1.AcceptChanges()
             RelacionEquipoBindingSource.DataSource = DS_Auxiliar1.RelacionHerramientas
-            txtReferenciaAduana.Text = CType(gobjEJBDocumento.documentoAduanaMultiple(0).referenciaAduana, String)
-            txtobservacionessupervisor.Text = CType(gobjEJBDocumento.documentoAduanaMultiple(0).observacionessupervisor, String)
-            txtCodigo.Text = CType(gobjEJBDocumento.codigo_de_documento, String)
+            txtReferenciaAduana.Text = gobjEJBDocumento.documentoAduanaMultiple(0).referenciaAduana
+            txtobservacionessupervisor.Text = gobjEJBDocumento.documentoAduanaMultiple(0).observacionessupervisor
+            txtCodigo.Text = gobjEJBDocumento.codigo_de_documento
 
             UcVehiculos1.AgregarVehiculos(gobjEJBDocumento.documentoAduanaMultiple(0).aduanaMultipleVehiculos)
             UcArchivos1.agregarArchivos(gobjEJBDocumento.relacion_Archivos)
@@ -155,7 +154,7 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
         EnlazarControles()
         ' Set after EnlazarControles. btnBuscarDocumento_Click passes this value as the document
         ' type.
-        gTipoDocumento = 12
+        gTipoDocumento = enumTipoDocumento.EntradaHerramienta
     End Sub
     
 
@@ -174,12 +173,11 @@ Partial Public Class DocumentoHerramientas : Inherits MdlGeneralesEX.DefaultForm
         ' numeric, and nothing here catches it.
         If txtCodigoDocumentoEntrada.Text.Trim.Length > 0 And txtNidDocEntrada.Text.Trim.Length > 0 Then
 
-            Dim lobjDocumento As New clDocumento1
             Dim lfrmDocumento As New DocumentoHerramientas
             lfrmDocumento.MdiParent = FPrincipal
             ' The entry opens as a separate MDI child under FPrincipal with the viewer role, and
             ' this form stays as it is.
-            lfrmDocumento.Init(enumEstadoDeDocumento.enviadoENTRADA_ETAPA_2, enumTipoDocumento.Documento_Entrada_Herramientas, enumRolesUsuario.Usuario_Visualizador, CInt(CType(txtNidDocEntrada.Text, String)), Nothing, Nothing)
+            lfrmDocumento.Init(enumEstadoDeDocumento.enviadoENTRADA_ETAPA_2, enumTipoDocumento.Documento_Entrada_Herramientas, enumRolesUsuario.Usuario_Visualizador, CInt(txtNidDocEntrada.Text), Nothing, Nothing)
             lfrmDocumento.Show()
         End If
     End Sub

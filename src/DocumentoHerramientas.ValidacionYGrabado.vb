@@ -32,11 +32,6 @@ Partial Public Class DocumentoHerramientas
             errorProviderForm.SetError(cmbTipoMovimiento, "Debe Seleccionar un tramite")
             error_ = 1
         End If
-
-        If cmbTipoMovimiento.Text.Trim().Length = 0 Then
-            errorProviderForm.SetError(cmbTipoMovimiento, "Debe Seleccionar un tramite")
-            error_ = 1
-        End If
         ' Only the exact text "Salida" requires an entry document. The error is placed on the
         ' visible label, not on the text field that holds the id.
         If cmbTipoMovimiento.Text.Equals("Salida") Then
@@ -91,7 +86,7 @@ Partial Public Class DocumentoHerramientas
             End If
         Next i
         'INICIO DE VALIDACIÓN PARA SUPERVISOR
-        If pTipoRolDocumento = 5 Then
+        If pTipoRolDocumento = enumRolesUsuario.Supervisor_Escritura Then
             ' Role 5 must write supervisor comments, whether or not the grid has rows. Focus moves
             ' to that field so the user can type them at once.
             If txtobservacionessupervisor.TextLength = 0 Then
@@ -138,13 +133,8 @@ Partial Public Class DocumentoHerramientas
         ' Copies the form into the loaded document, sends it as an update, stores the loaded files
         ' and reloads the document. Returns False on any failure.
         Dim resultado As Boolean
-        Dim resultadoActualizacion As Boolean = False
         Dim i As Integer
-        Dim ingresarComentario As String = ""
-        Dim Resultados As String = ""
         Try
-            gobjEJBDocumento.nid = gobjEJBDocumento.nid
-            gobjEJBDocumento.documentoAduanaMultiple(0).niddocumento = gobjEJBDocumento.nid
             gobjEJBDocumento.documentoAduanaMultiple(0).niddocumento = gobjEJBDocumento.nid
 
             ' Creation and update send the same fixed nidempresadestino value, so keep both places
@@ -290,11 +280,11 @@ Partial Public Class DocumentoHerramientas
     ''' </summary>
     ''' <returns>Boolean</returns>
     Private Function ArchivosActualizaLista() As Boolean
-        Dim i As Decimal = 0D
+        Dim i As Integer = 0
         If UcArchivos1.Cuantos > 0 Then
-            i = 0D
-            For i = 0D To UcArchivos1.Cuantos - 1
-                almacenarArchivo(UcArchivos1.Descripcion(CInt(i)), "N", UcArchivos1.Descripcion(CInt(i)))
+            i = 0
+            For i = 0 To UcArchivos1.Cuantos - 1
+                almacenarArchivo(UcArchivos1.Descripcion(i), "N", UcArchivos1.Descripcion(i))
             Next
         End If
     End Function
@@ -317,7 +307,6 @@ Partial Public Class DocumentoHerramientas
     Private Function CrearDocumento() As Boolean
         Dim resultadoCreacion As Boolean = False
         Dim resultado As Boolean
-        Dim ingresarComentario As String = ""
         Dim i As Integer
         Dim j As Integer
         j = 0

@@ -102,8 +102,4 @@ Namespace MdlGeneralesEX.WSEDIV2ControlEJB
         Public Property evento As String
     End Class
 
-    ''' <summary>A request class of the service that the form only creates.</summary>
-    Public Class AduanaMultipleDocumento
-    End Class
-
 End Namespace

@@ -1,3 +1,0 @@
-''' <summary>A document class that the document forms only create.</summary>
-Public Class clDocumento1
-End Class
