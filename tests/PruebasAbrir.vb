@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 4 and 12: opening a saved request, its edit rights, and closing it.</summary>
+''' <summary>Opening a saved request, its edit rights, and closing it.</summary>
 Public Class PruebasAbrir
     Inherits PruebaBase
 

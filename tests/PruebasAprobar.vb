@@ -1,6 +1,6 @@
 Imports MdlGeneralesEX.WSEDIV2ControlEJB
 
-''' <summary>Jobs 5 and 11: approving and signing, its refusals, self-assignment and incidents.</summary>
+''' <summary>Approving and signing, its refusals, self-assignment and incidents.</summary>
 Public Class PruebasAprobar
     Inherits PruebaBase
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>Job 10: attached files and vehicles are saved with the request and come back with it.</summary>
+''' <summary>Attached files and vehicles are saved with the request and come back with it.</summary>
 Public Class PruebasArchivosVehiculos
     Inherits PruebaBase
 

@@ -1,4 +1,4 @@
-''' <summary>Job 7: copying a request into a new one.</summary>
+''' <summary>Copying a request into a new one.</summary>
 Public Class PruebasCopiar
     Inherits PruebaBase
 

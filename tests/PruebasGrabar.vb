@@ -1,6 +1,6 @@
 Imports MdlGeneralesEX.WSEDIV2ControlEJB
 
-''' <summary>Jobs 2 and 3: saving a new request, saving changes, the reviewers' comments, and ValidaCampos's rules.</summary>
+''' <summary>Saving a new request, saving changes, the reviewers' comments, and ValidaCampos's rules.</summary>
 Public Class PruebasGrabar
     Inherits PruebaBase
 

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports MdlGeneralesEX.WSEDIV2ControlEJB
 
-''' <summary>Jobs 8 and 13: printing a request, the print rules, and the report cache.</summary>
+''' <summary>Printing a request, the print rules, and the report cache.</summary>
 Public Class PruebasImprimir
     Inherits PruebaBase
 

@@ -1,4 +1,4 @@
-''' <summary>Job 1: a new request from the main window's Nuevo.</summary>
+''' <summary>A new request from the main window's Nuevo.</summary>
 Public Class PruebasNuevo
     Inherits PruebaBase
 

@@ -1,4 +1,4 @@
-''' <summary>Job 6: a reviewer rejects a request; the creator corrects it; the refusals.</summary>
+''' <summary>A reviewer rejects a request; the creator corrects it; the refusals.</summary>
 Public Class PruebasRechazar
     Inherits PruebaBase
 

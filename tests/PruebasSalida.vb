@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Job 9: an exit request linked to its entry request.</summary>
+''' <summary>An exit request linked to its entry request.</summary>
 Public Class PruebasSalida
     Inherits PruebaBase
 
